@@ -224,4 +224,16 @@ Namespace My
             End Set
         End Property
     End Class
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        Friend ReadOnly Property Settings() As Global.DAQ_1000.My.MySettings
+            Get
+                Return Global.DAQ_1000.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
