@@ -320,9 +320,10 @@ Public Class Form1
                 tb_AD7.Text = GetNormalizedVoltageStr(normVol)
             End If
 
-            ' The scrolling window is set from Line1's point count. With VAL_MAXDOTSX 100 and 250
-            ' points, the bottom axis shows 150 to 250.
-            DotCount = Line1.Count
+            ' The scrolling window is set from the newest point's X, the row index, whichever
+            ' channels are chosen. With VAL_MAXDOTSX 100 and 250 points, the bottom axis shows 150
+            ' to 250.
+            DotCount = rowIndex
             If DotCount >= My.Settings.VAL_MAXDOTSX Then
                 TChart1.Axes.Bottom.SetMinMax(CType(DotCount - My.Settings.VAL_MAXDOTSX, Double), CType(DotCount, Double))
             End If
