@@ -70,6 +70,7 @@ Partial Class Form1
         Me.打印PToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.帮助LToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.FormulaToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.num_MaxDotsX = New System.Windows.Forms.NumericUpDown()
         Me.TChart1 = New Steema.TeeChart.TChart()
@@ -607,7 +608,7 @@ Partial Class Form1
         Me.ToolStrip1.AutoSize = False
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Right
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.保存SToolStripButton, Me.打印PToolStripButton, Me.toolStripSeparator, Me.帮助LToolStripButton})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.保存SToolStripButton, Me.打印PToolStripButton, Me.toolStripSeparator, Me.帮助LToolStripButton, Me.FormulaToolStripButton})
         Me.ToolStrip1.Location = New System.Drawing.Point(559, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
@@ -646,6 +647,15 @@ Partial Class Form1
         Me.帮助LToolStripButton.Name = "帮助LToolStripButton"
         Me.帮助LToolStripButton.Size = New System.Drawing.Size(34, 20)
         Me.帮助LToolStripButton.Text = "关于(&L)"
+        '
+        'FormulaToolStripButton
+        '
+        Me.FormulaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FormulaToolStripButton.Image = CType(resources.GetObject("FormulaToolStripButton.Image"), System.Drawing.Image)
+        Me.FormulaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.FormulaToolStripButton.Name = "FormulaToolStripButton"
+        Me.FormulaToolStripButton.Size = New System.Drawing.Size(34, 20)
+        Me.FormulaToolStripButton.Text = "Formula"
         '
         'Label4
         '
@@ -1328,6 +1338,7 @@ Partial Class Form1
     Friend WithEvents 打印PToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 帮助LToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FormulaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents tb_IntervalTotal As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents chk_ThresholdEnable As System.Windows.Forms.CheckBox

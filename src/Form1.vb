@@ -1108,6 +1108,16 @@ Public Class Form1
 
 #End Region
 
+#Region "Formula"
+
+    Private Sub FormulaToolStripButton_Click(sender As System.Object, e As System.EventArgs) Handles FormulaToolStripButton.Click
+        Dim fnFormula As New dlg_Formula
+        fnFormula.SetADxEnables(GetAdcChecked())
+        fnFormula.ShowDialog()
+    End Sub
+
+#End Region
+
     Private Sub num_Interval_ValueChanged(sender As System.Object, e As System.EventArgs) Handles num_Interval.ValueChanged
         ' Shows the interval in ms; for example 25 passes shows "250ms".
         tb_IntervalTotal.Text = num_Interval.Value * 10 & "ms"

@@ -68,7 +68,7 @@ Public Class clsExpEvaluation
     ''' A token ends at a space, a bracket, an operator or the last character. Returns the number of
     ''' errors found, and 0 when inputText is empty.
     ''' </summary>
-    Private Function SyntaxCheck(ByVal inputText As String) As Integer
+    Friend Function SyntaxCheck(ByVal inputText As String) As Integer
         Dim errorCount As Integer = 0
         Dim bracketCount = 0
         Dim text As String = ""
@@ -99,13 +99,13 @@ Public Class clsExpEvaluation
                     End If
             End Select
             ' The check at the last index lets a final token count even when no separator follows
-            ' it.
+            ' it; the token's length then takes in that last character.
             If isOperatorFlag OrElse idx = textLen - 1 Then
                 If text.Length > 0 Then
                     If isKeyword(text) = -1 Then
                         If Not (isValue(text)) Then
                             errorCount += 1
-                            RaiseEvent SyntaxErrorReport(ERROR_TYPE.KeyWord, stStartPos, idx)
+                            RaiseEvent SyntaxErrorReport(ERROR_TYPE.KeyWord, stStartPos, idx - stStartPos + If(isOperatorFlag, 0, 1))
                         End If
                     End If
                 End If

@@ -39,7 +39,36 @@ Public Class dlg_Formula
         rtb_Formula.SelectedText = btn.Text
     End Sub
 
-    Private Sub bt_ErrorCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_ErrorCheck.Click
+    Private WithEvents mExpEvaluation As New clsExpEvaluation
+    Private mBracketErrors As String = ""
 
+    ''' <summary>
+    ''' Marks each unknown word of the formula in red and tells the number of errors, naming a
+    ''' bracket that is left open or closed without an opening one.
+    ''' </summary>
+    Private Sub bt_ErrorCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_ErrorCheck.Click
+        rtb_Formula.SelectAll()
+        rtb_Formula.SelectionColor = rtb_Formula.ForeColor
+        mBracketErrors = ""
+
+        Dim errorCount As Integer = mExpEvaluation.SyntaxCheck(rtb_Formula.Text)
+        rtb_Formula.Select(rtb_Formula.TextLength, 0)
+        If errorCount = 0 Then
+            MsgBox("No error.")
+        Else
+            MsgBox(errorCount & " error(s)." & mBracketErrors)
+        End If
+    End Sub
+
+    Private Sub mExpEvaluation_SyntaxErrorReport(ByVal errorType As clsExpEvaluation.ERROR_TYPE, ByVal startPos As Integer, ByVal length As Integer) Handles mExpEvaluation.SyntaxErrorReport
+        Select Case errorType
+            Case clsExpEvaluation.ERROR_TYPE.KeyWord
+                rtb_Formula.Select(startPos, length)
+                rtb_Formula.SelectionColor = Color.Red
+            Case clsExpEvaluation.ERROR_TYPE.bracketLeft
+                mBracketErrors &= vbCrLf & "A ""("" is not closed."
+            Case clsExpEvaluation.ERROR_TYPE.bracketRight
+                mBracketErrors &= vbCrLf & "A "")"" has no ""("" before it."
+        End Select
     End Sub
 End Class
