@@ -14,8 +14,8 @@ Public Class Box
     Private ReadOnly logFile As String = IO.Path.GetTempFileName()
     Private ReadOnly server As Process
 
-    Public Sub New(Optional ByVal inputs As String = BENCH)
-        Me.New(PORT, "bash", StubsDir & "/daqbox.sh " & inputs)
+    Public Sub New()
+        Me.New(PORT, "bash", StubsDir & "/daqbox.sh " & BENCH)
     End Sub
 
     ''' <summary>Serves the port with any program; socat's SYSTEM address gives a shell command.</summary>
