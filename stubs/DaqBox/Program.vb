@@ -44,9 +44,9 @@ Module Program
             Dim command As String = Console.In.ReadLine()
             Do While command IsNot Nothing
                 Dim reply As String = Answer(command.Trim())
+                log.WriteLine(command.Trim() & " -> " & reply)
                 Console.Out.Write(reply & vbCrLf)
                 Console.Out.Flush()
-                log.WriteLine(command.Trim() & " -> " & reply)
                 command = Console.In.ReadLine()
             Loop
         End Using

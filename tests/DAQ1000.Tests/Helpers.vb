@@ -38,8 +38,10 @@ Public Class Box
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Process.Start("kill", CStr(server.Id)).WaitForExit()
-        server.WaitForExit()
+        If Not server.HasExited Then
+            Process.Start("kill", CStr(server.Id)).WaitForExit()
+            server.WaitForExit()
+        End If
         IO.File.Delete(logFile)
     End Sub
 End Class
