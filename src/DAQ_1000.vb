@@ -56,9 +56,13 @@ Public Class DAQ_1000
                     Exit Do
                 Else
                     ' The 10 ms sleep limits CPU use, and DoEvents keeps the form responsive. UI
-                    ' event handlers can therefore run during the wait.
+                    ' event handlers can therefore run during the wait. Only a thread with a
+                    ' message loop pumps: under Mono, a worker's DoEvents takes the window's X
+                    ' events, and the window thread can then hang or crash.
                     Threading.Thread.Sleep(10)
-                    Application.DoEvents()
+                    If Application.MessageLoop Then
+                        Application.DoEvents()
+                    End If
                 End If
             Loop Until My.Computer.Clock.TickCount > tickCount
         Catch ex As Exception
