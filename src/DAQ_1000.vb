@@ -438,10 +438,10 @@ Public Class DAQ_1000
         If reVal.Length > 0 Then
             Try
                 DMVal = CInt(reVal)
+                Return True
             Catch ex As Exception
-
+                Return False
             End Try
-            Return True
         Else
             Return False
         End If

@@ -113,6 +113,7 @@ Public Class DriverErrorTests
             Assert.False(daq.ReadDI(whole))
             Assert.False(daq.ReadD(whole))
             Assert.False(daq.ReadDx(2, whole))
+            Assert.False(daq.GetDM(whole))
             Assert.Equal(7, whole)
             Assert.False(daq.SetVref(1))
             Assert.False(daq.SetCompareThreshold(1))
