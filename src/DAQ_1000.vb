@@ -42,15 +42,16 @@ Public Class DAQ_1000
             Do
                 Dim iBytes As Integer = mSerial.BytesToRead
                 If iBytes > 0 Then
-                    ' A reply can arrive in several pieces, so text is collected until a piece
-                    ' holds CR LF. Text after that CR LF in the same piece is dropped.
-                    Dim strs As String = mSerial.ReadExisting
+                    ' A reply can arrive in several pieces, even with its CR and LF in two, so
+                    ' text is collected until all of it so far holds CR LF. Text after that CR LF
+                    ' is dropped.
+                    Dim strs As String = result & mSerial.ReadExisting
                     If strs.Contains(vbCrLf) Then
                         Dim iPos As Integer = InStr(strs, vbCrLf)
                         strs = Left(strs, iPos - 1)
                         isDone = True
                     End If
-                    result &= strs
+                    result = strs
                 End If
                 If isDone Then
                     Exit Do
