@@ -255,8 +255,6 @@ Public Class Form1
             Dim cellIndex As Integer
             Dim adjIndex As Integer
             Dim normVol As Double
-            Dim normVolText As String
-            Dim DotCount As Integer
 
             ' Only enabled channels have columns, in ascending order, as InitGrid builds them;
             ' adjIndex advances only for those. With AD1 and AD4 enabled, AD1 goes in column
@@ -323,9 +321,8 @@ Public Class Form1
             ' The scrolling window is set from the newest point's X, the row index, whichever
             ' channels are chosen. With VAL_MAXDOTSX 100 and 250 points, the bottom axis shows 150
             ' to 250.
-            DotCount = rowIndex
-            If DotCount >= My.Settings.VAL_MAXDOTSX Then
-                TChart1.Axes.Bottom.SetMinMax(CType(DotCount - My.Settings.VAL_MAXDOTSX, Double), CType(DotCount, Double))
+            If rowIndex >= My.Settings.VAL_MAXDOTSX Then
+                TChart1.Axes.Bottom.SetMinMax(rowIndex - My.Settings.VAL_MAXDOTSX, rowIndex)
             End If
 
         Catch ex As Exception
@@ -723,7 +720,6 @@ Public Class Form1
         bt_DM0.Click
 
         Dim bt As Button = CType(sender, Button)
-        Dim ioCount As Object = bt.Tag
 
         If bt.Text = "IN" Then
             bt.Text = "OUT"
