@@ -80,13 +80,13 @@ Public Class Form1
     ''' </summary>
     Private Sub Form1_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         evtStop.Set()
-        Dim sh As Integer = My.Computer.Clock.TickCount + cst_PORT_SEARCH_INTERVAL
+        Dim deadline As Integer = My.Computer.Clock.TickCount + cst_PORT_SEARCH_INTERVAL
         Do
             If evtClosed.WaitOne(0) Then
                 Exit Do
             End If
             Application.DoEvents()
-        Loop While My.Computer.Clock.TickCount <= sh
+        Loop While My.Computer.Clock.TickCount <= deadline
         ' Reached only if the worker has not set evtClosed within the wait.
         If evtClosed.WaitOne(0) = False Then
             dataThread.Abort()
@@ -473,7 +473,7 @@ Public Class Form1
         evtAckValid.Reset()
         evtSetCommand.Set()
 
-        Dim sh As Integer = My.Computer.Clock.TickCount + timeout
+        Dim deadline As Integer = My.Computer.Clock.TickCount + timeout
         Do
             If evtAckValid.WaitOne(0) Then
                 Exit Do
@@ -481,7 +481,7 @@ Public Class Form1
             Application.DoEvents()
             Threading.Thread.Sleep(cst_ACTION_INTERVAL)
 
-        Loop While My.Computer.Clock.TickCount <= sh
+        Loop While My.Computer.Clock.TickCount <= deadline
 
         ' The loop can also end by reaching the deadline, so the ack flag is checked again. Only a
         ' reply of exactly "TRUE" counts as success.
@@ -508,7 +508,7 @@ Public Class Form1
         evtAckValid.Reset()
         evtSetCommand.Set()
 
-        Dim sh As Integer = My.Computer.Clock.TickCount + timeout
+        Dim deadline As Integer = My.Computer.Clock.TickCount + timeout
         Do
             If evtAckValid.WaitOne(0) Then
                 Exit Do
@@ -516,7 +516,7 @@ Public Class Form1
             Application.DoEvents()
             Threading.Thread.Sleep(cst_ACTION_INTERVAL)
 
-        Loop While My.Computer.Clock.TickCount <= sh
+        Loop While My.Computer.Clock.TickCount <= deadline
 
         If (evtAckValid.WaitOne(0)) Then
             ack = ackString
@@ -752,7 +752,7 @@ Public Class Form1
         bt_DV0.Click
 
         Dim bt As Button = CType(sender, Button)
-        Dim ioCount As Object = bt.Tag
+        Dim pinNumber As Object = bt.Tag
         If bt.Text = "HIGH" Then
             bt.Text = "LOW"
         Else
@@ -762,12 +762,12 @@ Public Class Form1
         Dim val As Integer
         val = IIf(bt.Text = "HIGH", 1, 0)
         ' The Tag holds the pin number; Tag "6" gives bit &H40, the same bit GetDMode uses for P6.
-        Dim chBit As Integer = CInt(2 ^ CDbl(ioCount))
+        Dim chBit As Integer = CInt(2 ^ CDbl(pinNumber))
         Dim im As Integer = GetDMode()
 
         ' A level is sent only for a pin in OUT mode, for example "P6=1".
         If (chBit And im) Then
-            AsynSendToDevice("P" & ioCount & "=" & val, cst_PORT_SEARCH_INTERVAL)
+            AsynSendToDevice("P" & pinNumber & "=" & val, cst_PORT_SEARCH_INTERVAL)
         End If
 
     End Sub
@@ -831,7 +831,7 @@ Public Class Form1
         Return adcAll
     End Function
 
-    Private Function GetAdcCheckedCound() As Integer
+    Private Function GetAdcCheckedCount() As Integer
         Dim adcCount As Integer = 0
 
         If (CheckBox_AD0.Checked) Then
