@@ -461,7 +461,7 @@ Public Class Form1
 
     ' Command send with "Ack"
     ' ex "PA=0", OK? return "ack=TRUE"
-    Public Function AsynSendToDevice(ByVal command As String, Optional ByVal timeout As Integer = 1000) As Boolean
+    Public Function AsynSendToDevice(ByVal command As String, Optional ByVal timeout As Integer = cst_PORT_SEARCH_INTERVAL) As Boolean
 
         If isDevicePrepared = False Then
             Return False
@@ -497,7 +497,7 @@ Public Class Form1
     ' command="PM"; ack= "PM=63"
     ' command="DI"; ack= "DI=15"
     ' command="D"; ack= "D=63"
-    Public Function ReadFromDevice(ByVal command As String, ByRef ack As String, Optional ByVal timeout As Integer = 1000) As Boolean
+    Public Function ReadFromDevice(ByVal command As String, ByRef ack As String, Optional ByVal timeout As Integer = cst_PORT_SEARCH_INTERVAL) As Boolean
 
         ' Any non-empty reply counts as success; the caller parses the text.
         If isDevicePrepared = False Then
@@ -1116,7 +1116,7 @@ Public Class Form1
 
     Private Sub num_Interval_ValueChanged(sender As System.Object, e As System.EventArgs) Handles num_Interval.ValueChanged
         ' Shows the interval in ms; for example 25 passes shows "250ms".
-        tb_IntervalTotal.Text = num_Interval.Value * 10 & "ms"
+        tb_IntervalTotal.Text = num_Interval.Value * cst_ACTION_INTERVAL & "ms"
     End Sub
 
     Private Sub chk_ThresholdEnable_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chk_ThresholdEnable.CheckedChanged
