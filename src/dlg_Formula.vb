@@ -30,7 +30,7 @@ Public Class dlg_Formula
         bt_AD7.Enabled = (mADxChecks And 128) <> 0
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_Add.Click, bt_Sub.Click, bt_Mul.Click, bt_Div.Click, bt_Bracket.Click, _
+    Private Sub KeypadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_Add.Click, bt_Sub.Click, bt_Mul.Click, bt_Div.Click, bt_Bracket.Click, _
                                                                                                                                                         bt_AD0.Click, bt_AD1.Click, bt_AD2.Click, bt_AD3.Click, bt_AD4.Click, bt_AD5.Click, bt_AD6.Click, bt_AD7.Click, bt_Vref.Click
         Dim btn As Button
         btn = CType(sender, Button)
