@@ -109,10 +109,10 @@ Public Class Grid
 
     Private Class PreviewPages
         Inherits Panel
-        Private Const PAGE_WIDTH As Integer = 827, PAGE_HEIGHT As Integer = 1169, MARGIN As Integer = 60
+        Private Const PAGE_WIDTH As Integer = 827, PAGE_HEIGHT As Integer = 1169, PAGE_MARGIN As Integer = 60
         Private Const ROW_HEIGHT As Integer = 20, GAP As Integer = 20
         Private ReadOnly grid As Grid
-        Private ReadOnly rowsPerPage As Integer = (PAGE_HEIGHT - 2 * MARGIN) \ ROW_HEIGHT
+        Private ReadOnly rowsPerPage As Integer = (PAGE_HEIGHT - 2 * PAGE_MARGIN) \ ROW_HEIGHT
 
         Public Sub New(ByVal grid As Grid)
             Me.grid = grid
@@ -137,11 +137,11 @@ Public Class Grid
                 If r Mod rowsPerPage = 0 Then
                     g.FillRectangle(Brushes.White, AutoScrollPosition.X + GAP, top, PAGE_WIDTH, PAGE_HEIGHT)
                 End If
-                Dim y As Integer = top + MARGIN + (r Mod rowsPerPage) * ROW_HEIGHT
+                Dim y As Integer = top + PAGE_MARGIN + (r Mod rowsPerPage) * ROW_HEIGHT
                 If y + ROW_HEIGHT < e.ClipRectangle.Top OrElse y > e.ClipRectangle.Bottom Then
                     Continue For
                 End If
-                Dim x As Integer = AutoScrollPosition.X + GAP + MARGIN
+                Dim x As Integer = AutoScrollPosition.X + GAP + PAGE_MARGIN
                 For c As Integer = 0 To grid.Cols - 1
                     Dim w As Integer = grid.Column(c).Width
                     g.DrawRectangle(Pens.Black, x, y, w, ROW_HEIGHT)
